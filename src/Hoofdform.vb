@@ -34,6 +34,7 @@ Public Class Hoofdform
         m_ChildFormNumber += 1
         ' A new document has no file yet, so it must go through Save As first.
         ChildForm.nieuw = True
+        AddHandler ChildForm.FormClosed, AddressOf MDIParent1_MdiChildActivate
 
         ChildForm.Show()
         SaveToolStripMenuItem.Enabled = False
@@ -59,6 +60,7 @@ Public Class Hoofdform
             Try
                 ChildForm = New Teksverwerkerform
                 ChildForm.MdiParent = Me
+                AddHandler ChildForm.FormClosed, AddressOf MDIParent1_MdiChildActivate
                 reader = New StreamReader(bestand)
                 inhoud = reader.ReadToEnd()
                 ChildForm.Tekstpaneel.Text = inhoud
