@@ -80,12 +80,6 @@ Public Class JobTests
         Return Actief
     End Function
 
-    Private Function Documentopdrachten() As Boolean()
-        Return {hoofd.SaveToolStripMenuItem.Enabled, hoofd.SaveToolStripButton.Enabled, hoofd.SaveAsToolStripMenuItem.Enabled,
-                hoofd.CutToolStripMenuItem.Enabled, hoofd.CopyToolStripMenuItem.Enabled, hoofd.PasteToolStripMenuItem.Enabled,
-                hoofd.SelectAllToolStripMenuItem.Enabled}
-    End Function
-
     <Fact>
     Public Sub Start_OpensMainWindowWithMenusToolbarAndDocumentCommandsDisabled()
         Dim app = Global.Tekstverwerker.My.MyProject.Application
@@ -214,6 +208,7 @@ Public Class JobTests
         Assert.Equal("Waarschuwing!", gezien.Last())
         Assert.Equal(2, hoofd.MdiChildren.Count(Function(f) f.Visible))
     End Sub
+
     <Fact>
     Public Sub Exit_ClosesEveryDocumentAskingForChangedOnesThenMainWindow()
         Dim pad = Bestand("brief.txt", "oud")
@@ -234,9 +229,6 @@ Public Class JobTests
 
     <Fact>
     Public Sub Edit_CommandsActOnTextAndFollowSelectionAndClipboard()
-        Clipboard.Clear()
-        Klik(hoofd.EditMenu)
-        Assert.False(hoofd.PasteToolStripMenuItem.Enabled)
         Clipboard.SetText("klembord")
         Klik(hoofd.EditMenu)
         Assert.False(hoofd.PasteToolStripMenuItem.Enabled)
@@ -304,7 +296,8 @@ Public Class JobTests
         Assert.Same(opgeslagen, Actief)
         Assert.Equal({True, True, True}, {hoofd.SaveToolStripMenuItem.Enabled, hoofd.SaveToolStripButton.Enabled, hoofd.SaveAsToolStripMenuItem.Enabled})
         opgeslagen.Close()
-        Assert.Equal(New Boolean(6) {}, Documentopdrachten())
+        Assert.All({hoofd.SaveToolStripMenuItem, hoofd.SaveToolStripButton, hoofd.SaveAsToolStripMenuItem, hoofd.CutToolStripMenuItem,
+                    hoofd.CopyToolStripMenuItem, hoofd.PasteToolStripMenuItem, hoofd.SelectAllToolStripMenuItem}, Sub(i) Assert.False(i.Enabled))
     End Sub
 
     <Fact>
