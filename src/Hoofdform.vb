@@ -43,12 +43,11 @@ Public Class Hoofdform
 
     ''' <summary>
     ''' Each opened file gets its own child window. On a read error a message is shown and that
-    ''' window is never shown.
+    ''' window is disposed without being shown.
     ''' </summary>
     Private Sub OpenFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click, _
         OpenToolStripButton.Click
         Dim Dialogbox As New OpenFileDialog()
-        Dim reader As StreamReader
         Dim inhoud As String
         Dim resultaat As DialogResult
         Dim ChildForm As Teksverwerkerform
@@ -61,8 +60,9 @@ Public Class Hoofdform
                 ChildForm = New Teksverwerkerform
                 ChildForm.MdiParent = Me
                 AddHandler ChildForm.FormClosed, AddressOf MDIParent1_MdiChildActivate
-                reader = New StreamReader(bestand)
-                inhoud = reader.ReadToEnd()
+                Using reader As New StreamReader(bestand)
+                    inhoud = reader.ReadToEnd()
+                End Using
                 ChildForm.Tekstpaneel.Text = inhoud
                 ChildForm.naam = bestand
                 ChildForm.Show()
@@ -74,8 +74,8 @@ Public Class Hoofdform
                 ' The document now has a file name, so plain Save can write to it.
                 SaveToolStripMenuItem.Enabled = True
                 SaveToolStripButton.Enabled = True
-                reader.Close()
             Catch Uitzondering As Exception
+                ChildForm.Dispose()
                 MessageBox.Show("Fout bij het openen van het bestand " & bestand, "Fout bij het openen", MessageBoxButtons.OK, _
                                 MessageBoxIcon.Error)
             End Try
@@ -89,7 +89,6 @@ Public Class Hoofdform
     ''' </summary>
     Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
         Dim Dialogbox As New SaveFileDialog()
-        Dim Writer As StreamWriter
         Dim resultaat As DialogResult
         Dim ChildForm As Teksverwerkerform
         Dialogbox.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
@@ -98,14 +97,14 @@ Public Class Hoofdform
         If resultaat = Windows.Forms.DialogResult.OK Then
             Dim bestand As String = Dialogbox.FileName
             Try
-                Writer = New StreamWriter(bestand)
-                ChildForm = Me.ActiveMdiChild
-                Writer.Write(ChildForm.Tekstpaneel.Text)
+                Using Writer As New StreamWriter(bestand)
+                    ChildForm = Me.ActiveMdiChild
+                    Writer.Write(ChildForm.Tekstpaneel.Text)
+                End Using
                 ChildForm.naam = bestand
                 ChildForm.veranderd = False
                 ChildForm.nieuw = False
 
-                Writer.Close()
                 SaveToolStripMenuItem.Enabled = True
                 SaveToolStripButton.Enabled = True
             Catch Uitzondering As Exception
@@ -214,15 +213,14 @@ Public Class Hoofdform
     ''' disabled while the active document is still nieuw.
     ''' </summary>
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click, SaveToolStripButton.Click
-        Dim Writer As StreamWriter
         Dim ChildForm As Teksverwerkerform = Me.ActiveMdiChild
 
         Try
-            Writer = New StreamWriter(ChildForm.naam)
-            ChildForm = Me.ActiveMdiChild
-            Writer.Write(ChildForm.Tekstpaneel.Text)
+            Using Writer As New StreamWriter(ChildForm.naam)
+                ChildForm = Me.ActiveMdiChild
+                Writer.Write(ChildForm.Tekstpaneel.Text)
+            End Using
             ChildForm.veranderd = False
-            Writer.Close()
         Catch Uitzondering As Exception
             MessageBox.Show("Fout bij het openen van het bestand " & ChildForm.Text, "Fout bij het openen", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

@@ -203,8 +203,16 @@ Public Class JobTests
             Assert.Equal("Naamloos", Actief.Text)
         End Using
 
+        ' A full disk: a short text is written out only when the file is closed, and that fails.
+        File.Delete(pad)
+        Process.Start("ln", "-s /dev/full " & pad).WaitForExit()
+        document.Activate()
+        Antwoord(Nothing)
+        Klik(hoofd.SaveToolStripMenuItem)
+        Assert.Equal("Fout bij het openen", gezien.Last())
+
         Antwoord(Nothing, DialogResult.Cancel)
-        Actief.Close()
+        document.Close()
         Assert.Equal("Waarschuwing!", gezien.Last())
         Assert.Equal(2, hoofd.MdiChildren.Count(Function(f) f.Visible))
     End Sub
