@@ -34,7 +34,7 @@ Public Class Hoofdform
         m_ChildFormNumber += 1
         ' A new document has no file yet, so it must go through Save As first.
         ChildForm.nieuw = True
-        AddHandler ChildForm.FormClosed, AddressOf MDIParent1_MdiChildActivate
+        AddHandler ChildForm.FormClosed, AddressOf Hoofdform_MdiChildActivate
 
         ChildForm.Show()
         SaveToolStripMenuItem.Enabled = False
@@ -59,7 +59,7 @@ Public Class Hoofdform
             Try
                 ChildForm = New Teksverwerkerform
                 ChildForm.MdiParent = Me
-                AddHandler ChildForm.FormClosed, AddressOf MDIParent1_MdiChildActivate
+                AddHandler ChildForm.FormClosed, AddressOf Hoofdform_MdiChildActivate
                 Using reader As New StreamReader(bestand)
                     inhoud = reader.ReadToEnd()
                 End Using
@@ -118,7 +118,7 @@ Public Class Hoofdform
     ''' MdiChildren returns an array, so closing windows inside the loop does not disturb the
     ''' iteration. Each window is brought to the front before it is closed.
     ''' </summary>
-    Private Sub ExitToolsStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         For Each ChildForm As Form In Me.MdiChildren
             ChildForm.Activate()
             ChildForm.Focus()
@@ -162,7 +162,7 @@ Public Class Hoofdform
         Me.LayoutMdi(MdiLayout.Cascade)
     End Sub
 
-    Private Sub TileVerticleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TileVerticalToolStripMenuItem.Click
+    Private Sub TileVerticalToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TileVerticalToolStripMenuItem.Click
         Me.LayoutMdi(MdiLayout.TileVertical)
     End Sub
 
@@ -178,7 +178,7 @@ Public Class Hoofdform
     ''' ActiveMdiChild is Nothing. Save is enabled only for documents that came from a file, because
     ''' Save writes straight to naam without asking for a name.
     ''' </summary>
-    Private Sub MDIParent1_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
+    Private Sub Hoofdform_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
         Dim ChildForm As Teksverwerkerform
         If (Me.ActiveMdiChild Is Nothing) Then
             SaveToolStripMenuItem.Enabled = False

@@ -42,7 +42,7 @@ Public Class Teksverwerkerform
         End If
     End Sub
 
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub Teksverwerkerform_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Keeps the text area filling the whole client area.
         Me.Tekstpaneel.Size = Me.ClientSize
     End Sub
