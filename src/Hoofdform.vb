@@ -217,7 +217,6 @@ Public Class Hoofdform
 
         Try
             Using Writer As New StreamWriter(ChildForm.naam)
-                ChildForm = Me.ActiveMdiChild
                 Writer.Write(ChildForm.Tekstpaneel.Text)
             End Using
             ChildForm.veranderd = False
