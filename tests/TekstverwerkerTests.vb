@@ -6,7 +6,7 @@ Imports Tekstverwerker
 ''' Every modal dialog that opens is recorded by its caption and answered from the queue
 ''' (a file name is typed and Enter pressed, or a button picked); one that is not expected is cancelled.
 ''' </summary>
-Public Class JobTests
+Public Class TekstverwerkerTests
     Implements IDisposable
 
     Private ReadOnly map As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
@@ -289,7 +289,9 @@ Public Class JobTests
         Assert.Equal(een.PointToScreen(Point.Empty).Y, twee.PointToScreen(Point.Empty).Y)
         hoofd.WindowsMenu.ShowDropDown()
         Application.DoEvents()
-        Assert.Contains(twee.Text, hoofd.WindowsMenu.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text.Substring(i.Text.IndexOf(" ") + 1)))
+        Dim titels = hoofd.WindowsMenu.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text.Substring(i.Text.IndexOf(" ") + 1)).ToList()
+        hoofd.WindowsMenu.HideDropDown()
+        Assert.Contains(twee.Text, titels)
     End Sub
 
     <Fact>
